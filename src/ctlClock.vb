@@ -88,6 +88,32 @@ Partial Public Class ctlClock
     End Sub
 
     ''' <summary>
+    ''' Draws both hands from the face's centre, 30 degrees a number with 12 straight up. The little
+    ''' hand moves on by BigHandNum/12 of an hour step, as on a real clock.
+    ''' </summary>
+    Private Sub PictureBox1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+        Dim Radius As Double = PictureBox1.Width / 2
+        ' A quarter of HandWidth's share of the radius: about 9 pixels on a 300 pixel face.
+        Dim HandPen As New Pen(Color.Black, CSng(Radius * HandWidth / 4))
+
+        HandPen.StartCap = Drawing2D.LineCap.Round
+        HandPen.EndCap = Drawing2D.LineCap.Round
+        e.Graphics.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+        DrawHand(e.Graphics, HandPen, Radius, m_BigHandNum, BigHandLength, BigHandLengthOtherSide)
+        DrawHand(e.Graphics, HandPen, Radius, m_LittleHandNum + m_BigHandNum / 12, LittleHandLength, LittleHandLengthOtherSide)
+        HandPen.Dispose()
+    End Sub
+
+    Private Sub DrawHand(ByVal g As Graphics, ByVal HandPen As Pen, ByVal Radius As Double, ByVal Num As Double, ByVal Length As Double, ByVal OtherSide As Double)
+        Dim CentreX As Double = PictureBox1.Width / 2
+        Dim CentreY As Double = PictureBox1.Height / 2
+        Dim X As Double = Math.Sin(Num * Math.PI / 6) * Radius
+        Dim Y As Double = -Math.Cos(Num * Math.PI / 6) * Radius
+
+        g.DrawLine(HandPen, CSng(CentreX - X * OtherSide), CSng(CentreY - Y * OtherSide), CSng(CentreX + X * Length), CSng(CentreY + Y * Length))
+    End Sub
+
+    ''' <summary>
     ''' Keeps the face square at the smaller side and centred. A 200 by 120 control gives a 120 by
     ''' 120 face at left 40, top 0.
     ''' </summary>
