@@ -125,6 +125,7 @@ Public Class frmMain
         Loop
         CtlClock1.BigHandNum = bnum
         CtlClock1.LittleHandNum = lnum
+        CtlClock1.UpdateText()
         CtlClock1.Refresh()
     End Sub
 
