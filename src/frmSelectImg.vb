@@ -218,9 +218,9 @@ Public Class frmSelectImg
                 If Trim(Filename) = "" Then
                     exists = False
                 Else
-                    ' Saved as a PNG in the current folder. A backslash is added only when the
-                    ' path lacks one.
-                    Filename = m_FolderPath & IIf(m_FolderPath.EndsWith("\"), "", "\") & Filename & ".png"
+                    ' Saved as a PNG in the current folder. The platform's separator is added only
+                    ' when the path lacks one.
+                    Filename = m_FolderPath & IIf(m_FolderPath.EndsWith(IO.Path.DirectorySeparatorChar), "", IO.Path.DirectorySeparatorChar) & Filename & ".png"
                     If System.IO.File.Exists(Filename) Then
                         If MsgBox("This file already exists. Overwrite?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Already exists") = MsgBoxResult.Yes Then
                             Finished.Save(Filename, System.Drawing.Imaging.ImageFormat.Png)
@@ -285,7 +285,7 @@ Public Class frmSelectImg
                 If Trim(Filename) = "" Then
                     exists = False
                 Else
-                    Filename = m_FolderPath & IIf(m_FolderPath.EndsWith("\"), "", "\") & Filename & ".png"
+                    Filename = m_FolderPath & IIf(m_FolderPath.EndsWith(IO.Path.DirectorySeparatorChar), "", IO.Path.DirectorySeparatorChar) & Filename & ".png"
                     If System.IO.File.Exists(Filename) Then
                         If MsgBox("This file already exists. Overwrite?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Already exists") = MsgBoxResult.Yes Then
                             Finished.Save(Filename, System.Drawing.Imaging.ImageFormat.Png)
