@@ -46,7 +46,8 @@ Public Class ctlTimeInput
             ComboBox3.Text = ""
             ComboBox3.Items.Clear()
             RaiseEvent InProgress
-        Else
+        ElseIf ComboBox1.Text <> "" Then
+            ' Clearing the first list lands here with empty text; only a chosen hour offers O Clock.
             ComboBox2.Text = ""
             ComboBox2.Items.Clear()
             ComboBox2.Items.Add("O Clock")

@@ -64,6 +64,8 @@ Public Class frmSelectImg
         Else
             ListView1.CheckBoxes = False
             ListView1.View = View.Tile
+            ' The reload drops any selection, so OK waits for a new one.
+            cmdOK.Enabled = False
         End If
 
         ImgIndex = 0
@@ -77,7 +79,13 @@ Public Class frmSelectImg
                 ' ReDim Preserve grows the array by one slot and keeps the earlier paths.
                 ReDim Preserve FilePaths(ImgIndex)
                 FilePaths(ImgIndex) = FI.FullName
-                Img = Image.FromFile(FI.FullName)
+                Try
+                    Img = Image.FromFile(FI.FullName)
+                Catch
+                    ' An unreadable or damaged picture is left out; its slot in FilePaths is
+                    ' reused by the next picture.
+                    Continue For
+                End Try
                 ImgList.Images.Add(Thumbnail(Img, 64, 64, False, Color.White))
                 LvI = ListView1.Items.Add(FileNameNoExt(FI.Name), ImgIndex)
                 If MultiSelect Then
@@ -190,7 +198,13 @@ Public Class frmSelectImg
         dlg.Multiselect = False
         If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-            OriginalImage = Bitmap.FromFile(dlg.FileName)
+            Try
+                OriginalImage = Bitmap.FromFile(dlg.FileName)
+            Catch
+                ' An unreadable or damaged picture adds nothing.
+                dlg.Dispose()
+                Exit Sub
+            End Try
             WD = MaxWidth
             ' Fits width 300 and keeps the aspect ratio. An 800x600 image gives 300x225. A 600x800
             ' image gives height 400, which exceeds 300, so it becomes 225x300.
@@ -225,8 +239,9 @@ Public Class frmSelectImg
                         If MsgBox("This file already exists. Overwrite?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Already exists") = MsgBoxResult.Yes Then
                             Finished.Save(Filename, System.Drawing.Imaging.ImageFormat.Png)
                             ' The new file is recorded as checked, so in multi-select mode it
-                            ' comes up ticked after the reload.
-                            CheckedImgString = CheckedImgString & separator & Filename & separator
+                            ' comes up ticked after the reload. A file that was already ticked
+                            ' is taken out first, so it is not stored twice.
+                            CheckedImgString = CheckedImgString.Replace(separator & Filename & separator, separator) & separator & Filename & separator
                             CheckedImgString = CheckedImgString.Replace(separator & separator, separator)
                             exists = False
                         End If
@@ -242,6 +257,7 @@ Public Class frmSelectImg
             ' Reloading shows the new picture and reapplies the ticks.
             LoadFolder(m_FolderPath)
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
@@ -289,7 +305,7 @@ Public Class frmSelectImg
                     If System.IO.File.Exists(Filename) Then
                         If MsgBox("This file already exists. Overwrite?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Already exists") = MsgBoxResult.Yes Then
                             Finished.Save(Filename, System.Drawing.Imaging.ImageFormat.Png)
-                            CheckedImgString = CheckedImgString & separator & Filename & separator
+                            CheckedImgString = CheckedImgString.Replace(separator & Filename & separator, separator) & separator & Filename & separator
                             CheckedImgString = CheckedImgString.Replace(separator & separator, separator)
                             exists = False
                         End If

@@ -51,6 +51,8 @@ Public Class GameTests
             Input.ComboBox2.Text = "To"
             Input.ComboBox3.Text = "4"
             Assert.AreEqual(2, Finished)
+            Input.ComboBox1.SelectedIndex = -1
+            Assert.AreEqual(2, Finished)
             Input.Reset()
             Assert.AreEqual(0, Input.ComboBox2.Items.Count)
             Assert.AreEqual(0, Input.ComboBox3.Items.Count)

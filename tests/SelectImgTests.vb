@@ -29,10 +29,14 @@ Public Class SelectImgTests
     End Function
 
     <Test> Sub SinglePickGivesThePicturePicked()
+        IO.File.WriteAllText(IO.Path.Combine(Folder, "broken.png"), "not a picture")
         Using Dlg As New frmSelectImg
             Dlg.LoadFolder(Folder)
             Dlg.Show()
             CollectionAssert.AreEquivalent({"a", "b", "c", "d", "e"}, Dlg.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            Assert.IsFalse(Dlg.cmdOK.Enabled)
+            Dlg.ListView1.Items(2).Selected = True
+            Dlg.LoadFolder(Folder)
             Assert.IsFalse(Dlg.cmdOK.Enabled)
             Dlg.ListView1.Items(2).Selected = True
             Assert.IsTrue(Dlg.cmdOK.Enabled)
@@ -76,24 +80,33 @@ Public Class SelectImgTests
         End Using
     End Sub
 
+    Private Sub OpenFile(ByVal Picture As String)
+        WhenShown(Of Form)(Function(f) f.Text = "Open File", Sub(f)
+                                                                 f.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "").Text = Picture
+                                                                 CType(f.AcceptButton, Button).PerformClick()
+                                                             End Sub)
+    End Sub
+
     <Test> Sub AddedPictureIsSavedFittedAndTicked()
         Dim Source As String = IO.Path.GetTempFileName()
+        Dim Broken As String = IO.Path.GetTempFileName()
 
         Using Img As New Bitmap(600, 400)
             Img.Save(Source, Imaging.ImageFormat.Png)
         End Using
-        WhenShown(Of Form)(Function(f) f.Text = "Open File", Sub(f)
-                                                                 f.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "").Text = Source
-                                                                 CType(f.AcceptButton, Button).PerformClick()
-                                                             End Sub)
-        WhenShown(Of Form)(Function(f) f.Text = "Name", Sub(f)
-                                                            f.Controls.OfType(Of TextBox).First().Text = "Sunset"
-                                                            f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
-                                                        End Sub)
+        IO.File.WriteAllText(Broken, "not a picture")
         Using Dlg As New frmSelectImg With {.MultiSelect = True, .CheckedImgString = ""}
             Dlg.LoadFolder(Folder)
             Dlg.Show()
             Dlg.ListView1.Items(0).Checked = False
+            OpenFile(Broken)
+            Dlg.cmdAddFromFile.PerformClick()
+            Assert.AreEqual(5, Dlg.ListView1.Items.Count)
+            OpenFile(Source)
+            WhenShown(Of Form)(Function(f) f.Text = "Name", Sub(f)
+                                                                f.Controls.OfType(Of TextBox).First().Text = "Sunset"
+                                                                f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                                                            End Sub)
             Dlg.cmdAddFromFile.PerformClick()
             Using Saved As New Bitmap(IO.Path.Combine(Folder, "Sunset.png"))
                 Assert.AreEqual(New Size(300, 200), Saved.Size)
@@ -103,5 +116,6 @@ Public Class SelectImgTests
             Assert.AreEqual(5, Items.Count(Function(i) i.Checked))
         End Using
         IO.File.Delete(Source)
+        IO.File.Delete(Broken)
     End Sub
 End Class
