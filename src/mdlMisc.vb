@@ -24,17 +24,16 @@ Module mdlMisc
 
     Public Function Thumbnail(ByRef Img As Bitmap, ByVal MaxWidth As Integer, ByVal MaxHeight As Integer, ByVal FillWidthHeight As Boolean, ByVal BackgroundColor As System.Drawing.Color)
         Dim tmpg As Graphics
-        Dim tmpHeight As Integer = MaxWidth
-        ' tmpHeight holds the drawn width and tmpWidth the drawn height. A 400x200 image in a
-        ' 100x100 box gives width 100 and height 50.
-        Dim tmpWidth As Integer = tmpHeight / (Img.Width / Img.Height)
+        Dim tmpWidth As Integer = MaxWidth
+        ' A 400x200 image in a 100x100 box gives width 100 and height 50.
+        Dim tmpHeight As Integer = tmpWidth / (Img.Width / Img.Height)
         Dim Bmp As Bitmap
 
         ' If the height overflows the box, clamp it and rescale the width. A 200x400 image in a
         ' 100x100 box gives height 100 and width 50.
-        If tmpWidth > MaxHeight Then
-            tmpWidth = MaxHeight
-            tmpHeight = tmpWidth * (Img.Width / Img.Height)
+        If tmpHeight > MaxHeight Then
+            tmpHeight = MaxHeight
+            tmpWidth = tmpHeight * (Img.Width / Img.Height)
         End If
 
         If FillWidthHeight = True Then
@@ -46,15 +45,15 @@ Module mdlMisc
             tmpg.Clear(BackgroundColor)
 
             ' Centres the scaled image, leaving equal background margins.
-            tmpg.DrawImage(Img, New Rectangle((MaxWidth - tmpHeight) / 2, (MaxHeight - tmpWidth) / 2, tmpHeight, tmpWidth), New Rectangle(0, 0, Img.Width, Img.Height), GraphicsUnit.Pixel)
+            tmpg.DrawImage(Img, New Rectangle((MaxWidth - tmpWidth) / 2, (MaxHeight - tmpHeight) / 2, tmpWidth, tmpHeight), New Rectangle(0, 0, Img.Width, Img.Height), GraphicsUnit.Pixel)
             tmpg.Dispose()
         Else
-            Bmp = New Bitmap(tmpHeight, tmpWidth, Imaging.PixelFormat.Format24bppRgb)
+            Bmp = New Bitmap(tmpWidth, tmpHeight, Imaging.PixelFormat.Format24bppRgb)
             tmpg = Graphics.FromImage(Bmp)
 
             tmpg.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
             tmpg.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-            tmpg.DrawImage(Img, New Rectangle(0, 0, tmpHeight, tmpWidth), New Rectangle(0, 0, Img.Width, Img.Height), GraphicsUnit.Pixel)
+            tmpg.DrawImage(Img, New Rectangle(0, 0, tmpWidth, tmpHeight), New Rectangle(0, 0, Img.Width, Img.Height), GraphicsUnit.Pixel)
             tmpg.Dispose()
         End If
 
