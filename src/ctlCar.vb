@@ -259,7 +259,7 @@ Public Class ctlCar
 
         TimeDetla = (Now - CarStartTime).TotalMilliseconds
 
-        ' The crash reuses the backward duration of 5000 ms, which matches the literal below.
+        ' The crash reuses the backward duration.
         If TimeDetla >= CarBackwardMillSecs Then
             'Car has finished animation.
             TimerInitialCrash.Enabled = False
@@ -270,7 +270,7 @@ Public Class ctlCar
         Else
             ' Rolls up to 20 pixels off the left edge, reaching -10 at 2500 ms, then snaps back to
             ' 0 when done.
-            PicBoxCar.Left = (TimeDetla / 5000) * -20
+            PicBoxCar.Left = (TimeDetla / CarBackwardMillSecs) * -20
         End If
 
 
