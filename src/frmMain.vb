@@ -83,7 +83,7 @@ Public Class frmMain
 
 
         ' Menus and the control box are hidden, so CtlClosButton1 becomes the close control.
-        If True Then
+        If FullScreen Then
             ToolStrip1.Visible = False
             Me.Text = ""
             StatusStrip1.Visible = False
