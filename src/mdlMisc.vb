@@ -69,26 +69,26 @@ Module mdlMisc
 
     Public Function StripInvalidChars(ByVal OrigSTR As String, ByVal AllowLetters As Boolean, ByVal AllowNumbers As Boolean, ByVal OtherAllowableChars As String) As String
         Dim tmp As String
-        Dim Bool As Boolean
+        Dim Allowed As Boolean
         Dim Tmpchar As Char
 
         tmp = ""
         For MYIDX = 0 To OrigSTR.Length - 1
             Tmpchar = OrigSTR.Substring(MYIDX, 1)
-            Bool = False
+            Allowed = False
 
             If AllowLetters = True Then
                 ' Only ASCII A-Z and a-z count as letters.
-                If (Asc(Tmpchar) >= 65 And Asc(Tmpchar) <= 90) Or (Asc(Tmpchar) >= 97 And Asc(Tmpchar) <= 122) Then Bool = True
+                If (Asc(Tmpchar) >= 65 And Asc(Tmpchar) <= 90) Or (Asc(Tmpchar) >= 97 And Asc(Tmpchar) <= 122) Then Allowed = True
             End If
 
             If AllowNumbers = True Then
-                If Asc(Tmpchar) >= 48 And Asc(Tmpchar) <= 57 Then Bool = True
+                If Asc(Tmpchar) >= 48 And Asc(Tmpchar) <= 57 Then Allowed = True
             End If
 
-            If InStr(OtherAllowableChars, Tmpchar) <> 0 Then Bool = True
+            If InStr(OtherAllowableChars, Tmpchar) <> 0 Then Allowed = True
 
-            If Bool = True Then tmp &= Tmpchar
+            If Allowed = True Then tmp &= Tmpchar
         Next MYIDX
         Return tmp
     End Function
